@@ -82,14 +82,10 @@ Public Const GPMtoLitersPerMin As Single = 3.78541
 ''' </summary>
 Public Const MaxUnitTypeUsed As Long = 30
 
-#Region "New Constants for Existing Conversions (Centralized)"
-
 Public Const ATMtoMPa As Double = 0.101325
 Public Const TonneForceToNewton As Double = 9806.65
 Public Const PoundFtToKgMeter As Double = 0.1382552
 Public Const PoundFtToNewtonMeter As Double = 1.35582
-
-#End Region
 
 
 End Module
